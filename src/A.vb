@@ -1,0 +1,2 @@
+#Region "IO&Ports"
+#End Region

@@ -1,0 +1,180 @@
+Imports System.IO
+
+Module C_Setting
+    Public DatFirstName As String = "[U186_Analog_Redio]"
+
+    Private SetLang() As String, Loadpath() As String
+    Public FileLong As Integer
+    Public PathLong As Integer
+    Public FREQSELECT() As String
+    Public SetRXFQMax() As Double
+    Public SetRXFQMin() As Double ' 频率范围
+    Public AllKey As String 'MASTER_KEY
+    Public HANDSRT As String  '1=>握手，0=>没握手
+    Public SaveCompotr As String '保存的COM号
+    Public PathLoad As String '装载路径
+    Public DAT1() As String
+    ''' <summary>
+    ''' Reads the settings file as "key = value" lines. Keys are matched case-insensitively and
+    ''' unknown keys are ignored.
+    ''' </summary>
+    Public Sub SettingINI_set()
+        Dim ck As Boolean
+        Try
+            ck = DAT_Load(SettingPath, SetLang, C_Setting.FileLong, True, False)
+        Catch ex As Exception
+            ck = False
+        End Try
+        Dim indexId As Integer
+        For i As Integer = 0 To C_Setting.FileLong
+            indexId = SetLang(i).IndexOf("=")
+            If indexId > -1 Then
+                ' Only the text between the first and second "=" is kept as the value.
+                Dim s() As String = SetLang(i).Trim.Split("="c)
+                If UBound(s) >= 1 Then
+                    Dim a1 As Integer
+                    s(0) = s(0).Trim
+                    s(1) = s(1).Trim
+                    Select Case s(0).ToLower
+                        Case "path"
+                            PathLoad = s(1) '装载路径
+                        Case "language"
+                            If s(1).ToLower = "chinese" Then
+                                LangFlag = True : LSid = 1
+                            Else
+                                LangFlag = False : LSid = 0
+                            End If
+                            AFLang.ListBox1.SelectedIndex = LSid
+                        Case "comport"
+                            Try
+                                If s(1) <> "" Then
+                                    SaveCompotr = s(1)
+                                    ' A value such as "3" selects COM3. A non-numeric value or 0
+                                    ' stores "0" and blanks the status text.
+                                    If Val(C_Setting.SaveCompotr) > 0 Then
+                                        A.COMStatus.Text = "COM" + SaveCompotr
+                                        A.SerialPort1.PortName = "COM" + SaveCompotr
+                                    Else
+                                        SaveCompotr = CStr(0) : A.COMStatus.Text = "   "
+                                    End If
+                                Else
+                                    SaveCompotr = CStr(0)
+                                End If
+                            Catch ex As Exception
+                            End Try
+                        Case "radioname"  'DataFirstName[U186_Analog_Redio]
+                            a1 = s(1).IndexOf("[")
+                            If a1 <> -1 Then
+                                DatFirstName = s(1).Trim.ToUpper ' 数据头
+                            End If
+                        Case "masterkey"
+                            AllKey = s(1)
+                        Case "communication"
+                            HANDSRT = s(1)
+                        Case "channel"
+                            Try
+                                CHMax = CInt(Val(s(1)))
+                            Catch ex As Exception
+                                CHMax = 16
+                            End Try
+                        Case "saveencrypt"
+                        Case "readwritelatency" ' 写ms数
+                            ' Must be numeric: CInt throws here and the remaining lines are not
+                            ' read.
+                            RWLatency = CInt(s(1))
+                        Case "readwritesave"
+                            RWSave = CInt(s(1)) ' 读写读是否存盘 默认保存
+                    End Select
+                    ' Indexed keys are a 7-letter prefix plus an index, e.g. "DataMax2 = 520" sets
+                    ' SetRXFQMax(2) = 520. Longer plain keys fall through harmlessly.
+                    If s(0).Length > 7 Then '>7
+                        Dim mc As Integer = CInt(Val(s(0).Substring(7)))
+                        Select Case s(0).Substring(0, 7).ToLower
+                            Case "fqvalue"
+                                SetRXFQ_Get(s(1), mc)
+                            Case "datamin"
+                                ' ReDim Preserve sizes to this index, so a lower index after a
+                                ' higher one shrinks the array and drops the higher entries.
+                                ReDim Preserve SetRXFQMin(mc)
+                                SetRXFQMin(mc) = Val(s(1))
+                            Case "datamax"
+                                ReDim Preserve SetRXFQMax(mc)
+                                SetRXFQMax(mc) = Val(s(1))
+                        End Select
+                    End If
+                End If
+            End If
+        Next
+    End Sub
+
+    '把一行Freq安排到FREQSELECT(i)
+    Public Sub SetRXFQ_Get(ByVal s As String, ByVal Z As Integer)
+        ReDim Preserve FREQSELECT(Z)
+        FREQSELECT(Z) = s
+        Dim mc As Integer
+        Try
+            With A.ComboBox1
+                mc = .Items.Count
+                ' Adds only one placeholder item, so FQValue indices must run consecutively from
+                ' 0. After a gap, Items(Z) throws and the entry stays only in FREQSELECT.
+                If mc < (Z + 1) Then .Items.Add(Z + 1 - mc)
+                Com1Max = .Items.Count
+                .Items(Z) = s
+            End With
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    '用户关闭时,重新保存所有设计
+    Public Sub Setting_Resave()
+        '将全球项目存盘:
+        If UBound(SetLang) < 16 Then ReDim Preserve SetLang(16)
+        ' Only slots 0, 1, 2, 5, 6 and 11 are rewritten. Other loaded lines are written back
+        ' unchanged.
+        SetLang(0) = "[Run]"
+
+        If LangFlag = True Then
+            SetLang(1) = "Language = Chinese"
+        Else
+            SetLang(1) = "Language = English"
+        End If
+
+        SetLang(2) = "Comport = " & C_Setting.SaveCompotr '串口
+
+        SetLang(5) = "ReadWriteLatency = " & CStr(RWLatency) '写ms
+        SetLang(6) = "ReadWriteSave = " & CStr(RWSave) '读写时，是否存盘
+
+        SetLang(11) = "Path = " & C_Setting.PathLoad '装载路径
+
+        File.WriteAllLines(SettingPath, SetLang)
+    End Sub
+    Public Sub RWTime_Resave()
+        Dim st As String = Application.StartupPath & "\RWTime.txt"
+        ' The log is always cleared, whether or not it was saved.
+        If RWSave <> 0 Then File.WriteAllLines(st, DAT1) '读写时，是否存盘
+
+        RWCount = -1 : DAT1 = Nothing
+    End Sub
+
+    Public Sub GetLoadPath()
+        Dim st As String = Application.StartupPath & "\LRT.log"
+        DAT_Load(st, Loadpath, PathLong, False, False)
+
+        For Each s As String In Loadpath
+            ' Every line must have at least 4 non-space characters, or Substring throws. The first
+            ' "path" line wins.
+            If s.Replace(" ", "").Substring(0, 4).ToLower = "path" Then
+                PathLoad = s.Substring(s.IndexOf("=") + 1).Trim
+                Exit Sub
+            End If
+        Next
+    End Sub
+    Public Sub SetLoadPath()
+        Dim st As String = Application.StartupPath & "\LRT.log"
+        If UBound(Loadpath) < 0 Then ReDim Preserve Loadpath(0)
+        ' Replaces only the first line and keeps any others.
+        Loadpath(0) = "Path = " & C_Setting.PathLoad
+        File.WriteAllLines(st, Loadpath)
+    End Sub
+
+End Module

@@ -1,0 +1,3 @@
+#Region "配置"
+
+#End Region
