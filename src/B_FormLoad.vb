@@ -1,4 +1,8 @@
 Module B_FormLoad
+    Public Sub Main()
+        FormLoad()
+        Application.Run(A)
+    End Sub
     Public Sub FormLoad()
         '******************程序加载***************
         ProgName = Application.ProductName

@@ -1,0 +1,2 @@
+Public Class AFabout
+End Class
