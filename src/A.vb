@@ -119,8 +119,9 @@ Public Class A
     End Sub
 
     Private Sub DGV_CellValidating(ByVal sender As Object, ByVal e As DataGridViewCellValidatingEventArgs) Handles DGV.CellValidating
-        If e.ColumnIndex <> 1 OrElse Not DGV.IsCurrentCellDirty OrElse e.FormattedValue = "" Then Exit Sub
-        Dim Freq As Double = Val(Replace(e.FormattedValue, ",", "."))
+        Dim Typed As String = CStr(e.FormattedValue)
+        If e.ColumnIndex <> 1 OrElse Typed = "" OrElse Typed = CStr(DGV.Item(1, e.RowIndex).Value) Then Exit Sub
+        Dim Freq As Double = Val(Replace(Typed, ",", "."))
         If Freq < RXFQMin Or Freq > RXFQMax Then
             FormMsgBox(ProgName, 12, LangStr(1009) & ": " & RXFQMin & " - " & RXFQMax, 300, 160)
             e.Cancel = True

@@ -39,10 +39,10 @@ Partial Class AFLang
         'ListBox1
         '
         Me.ListBox1.FormattingEnabled = True
-        Me.ListBox1.ItemHeight = 12
+        Me.ListBox1.IntegralHeight = False
         Me.ListBox1.Items.AddRange(New Object() {"English", "中文(Chinese)"})
         Me.ListBox1.Location = New System.Drawing.Point(12, 34)
-        Me.ListBox1.Size = New System.Drawing.Size(200, 40)
+        Me.ListBox1.Size = New System.Drawing.Size(200, 44)
         Me.ListBox1.TabIndex = 1
         Me.ListBox1.Name = "ListBox1"
         '

@@ -2,7 +2,9 @@ Public Class AFLang
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
         LSid = ListBox1.SelectedIndex
         LangFlag = LSid = 1
+        ControlToData() ' The lists are rebuilt in the new language: keep the grid, then show it again.
         LangChanged()
+        ReadToLoad()
         Setting_Resave()
         Me.Close()
     End Sub

@@ -16,7 +16,7 @@ Module H_读写频
         End If
         Get_PortName()
         Dim PortIndex As Integer = -1
-        For Each ComName As String In ComList
+        For Each ComName As String In If(ComList, New String() {})
             ' PortName cannot be changed while the port is open, so it is closed first.
             If A.SerialPort1.IsOpen Then A.SerialPort1.Close()
             PortIndex += 1
@@ -43,16 +43,18 @@ Module H_读写频
         ' Latencies above 400 fall back to 20.
         If RWLatency > 400 Then RWLatency = 20
         Try
+            ' With Communication = 1 the radio must first shake hands and accept the password.
+            Dim HandOK As Boolean = HANDSRT <> "1" OrElse (Connect1() AndAlso SendStart1() AndAlso PassWordFlag)
             Select Case RorW
                 Case False                  '写
                     ControlToData()
-                    If WriteFQData(0, 16) Then
+                    If HandOK AndAlso WriteFQData(0, 16) Then
                         FormMsgBox(ProgName, 2, LangStr(1420), 300, 160)
                     Else
                         FormMsgBox(ProgName, 2, LangStr(1421), 300, 160)
                     End If
                 Case True                   '读
-                    If ReadFQData(0, 16) Then
+                    If HandOK AndAlso ReadFQData(0, 16) Then
                         FormMsgBox(ProgName, 2, LangStr(1418), 300, 160)
                         ReadToLoad()
                     Else

@@ -2,7 +2,7 @@ Module G_ReadToLoad
     ''' <summary>
     ''' Copies the form back into PublicParam and ChannelParam. Per row: 4 channel number, 5 to 8
     ''' receive and 9 to 12 transmit frequency, 13 to 15 and 16 to 18 the two tone slots (type byte,
-    ''' then two value bytes), 19 to 22 option list positions.
+    ''' then two value bytes), 19 to 24 option list positions.
     ''' </summary>
     Public Sub ControlToData()
         With A
@@ -99,11 +99,14 @@ Module G_ReadToLoad
                             Next
                     End Select
                 Next
-                ' Stores the position in the column list, or -1 when the cell text is not in it.
+                ' Stores the position in the column list, or -1 (FF, integer checks being off) when
+                ' the cell text is not in it.
                 ChannelParam(i, 19) = .Column8.Items.IndexOf(.DGV.Item(8, i).Value)
                 ChannelParam(i, 20) = .Column7.Items.IndexOf(.DGV.Item(7, i).Value)
                 ChannelParam(i, 21) = .Column6.Items.IndexOf(.DGV.Item(6, i).Value)
                 ChannelParam(i, 22) = .Column5.Items.IndexOf(.DGV.Item(5, i).Value)
+                ChannelParam(i, 23) = .Column10.Items.IndexOf(.DGV.Item(10, i).Value)
+                ChannelParam(i, 24) = .Column11.Items.IndexOf(.DGV.Item(11, i).Value)
             Next
         End With
     End Sub
