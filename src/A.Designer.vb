@@ -696,6 +696,7 @@ Partial Class A
         '
         'PrintPreviewDialog1
         '
+        Me.PrintPreviewDialog1.ClientSize = New System.Drawing.Size(800, 600)
         Me.PrintPreviewDialog1.Document = Me.PrintDocument1
         Me.PrintPreviewDialog1.Name = "PrintPreviewDialog1"
         '
