@@ -64,15 +64,14 @@ Public Class A
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         e.Graphics.PageUnit = GraphicsUnit.Point
-        Dim Area As New RectangleF(e.MarginBounds.Left * 0.72F, e.MarginBounds.Top * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
-        Dim CellW As Single = Area.Width / DGV.Columns.Count
-        Dim Y As Single = Area.Top
+        Dim CellW As Single = e.MarginBounds.Width * 0.72F / DGV.Columns.Count
+        Dim Y As Single = e.MarginBounds.Top * 0.72F
         Dim NoClip As New StringFormat(StringFormatFlags.NoClip) ' Mono's printer output drops clipped text.
         For i As Integer = -1 To DGV.Rows.Count - 1
             If i >= 0 AndAlso CStr(DGV.Item(1, i).Value) = "" Then Continue For
             For j As Integer = 0 To DGV.Columns.Count - 1
                 e.Graphics.DrawString(If(i < 0, DGV.Columns(j).HeaderText, CStr(DGV.Item(j, i).Value)), DGV.Font, Brushes.Black,
-                                      New RectangleF(Area.Left + j * CellW, Y, CellW, 36), NoClip)
+                                      New RectangleF(e.MarginBounds.Left * 0.72F + j * CellW, Y, CellW, 36), NoClip)
             Next
             Y += 36
         Next
