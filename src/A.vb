@@ -107,7 +107,7 @@ Public Class A
     ''' an unused row that gets one takes the defaults. Without one, they are emptied and locked.
     ''' </summary>
     Private Sub DGV_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGV.CellValueChanged
-        If e.ColumnIndex <> 1 Then Exit Sub
+        If e.ColumnIndex <> 1 OrElse e.RowIndex < 0 Then Exit Sub
         Dim Used As Boolean = CStr(DGV.Item(1, e.RowIndex).Value) <> ""
         For j As Integer = 2 To DGV.Columns.Count - 1
             With DGV.Item(j, e.RowIndex)
