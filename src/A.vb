@@ -46,11 +46,17 @@ Public Class A
         If PickDat(SaveFileDialog1) Then ControlToData() : File_Save(SaveFileDialog1.FileName)
     End Sub
 
+    ''' <summary>
+    ''' Print and Print preview each put the printer's controller back first: Mono's preview leaves
+    ''' its own on PrintDocument1, and takes up the one that a print leaves there.
+    ''' </summary>
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintToolStripMenuItem.Click, PrintToolStripButton.Click
+        PrintDocument1.PrintController = New Printing.StandardPrintController()
         If PrintDialog1.ShowDialog() = DialogResult.OK Then PrintDocument1.Print()
     End Sub
 
     Private Sub PrintPreviewToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintPreviewToolStripMenuItem.Click, PrintPreviewToolStripButton.Click
+        PrintDocument1.PrintController = New Printing.StandardPrintController()
         PrintPreviewDialog1.ShowDialog()
     End Sub
 

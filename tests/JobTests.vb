@@ -116,19 +116,35 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub PrintDrawsTheChannelList()
+    Public Sub PrintAndPreviewEachDoTheirJobOneAfterTheOther()
         Load()
-        Dim Pages = Run(Function()
-                            With MainForm.PrintDocument1
-                                .PrintController = New Drawing.Printing.PreviewPrintController()
-                                .Print()
-                                Return CType(.PrintController, Drawing.Printing.PreviewPrintController).GetPreviewPageInfo()
-                            End With
-                        End Function)
-        Assert.Single(Pages)
-        Dim Page As New Drawing.Bitmap(Pages(0).Image)
-        Dim Inked = Enumerable.Range(0, Page.Height \ 4).Count(Function(y) Enumerable.Range(0, Page.Width \ 4).Any(Function(x) Page.GetPixel(x * 4, y * 4).GetBrightness() < 0.5))
-        Assert.InRange(Inked, 2, Page.Height \ 8)
+        Dim Printed As String = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/PDF"
+        Dim Inked As New List(Of Integer)
+        Answer = Sub(F)
+                     If TypeOf F Is PrintPreviewDialog Then
+                         Dim Shown As PrintPreviewControl = CType(F, PrintPreviewDialog).PrintPreviewControl
+                         Shown.Zoom = 1
+                         Dim Shot As New Drawing.Bitmap(Shown.Width, Shown.Height)
+                         Shown.DrawToBitmap(Shot, New Drawing.Rectangle(0, 0, Shot.Width, Shot.Height))
+                         Inked.Add(Enumerable.Range(0, Shot.Height).Count(Function(y) Enumerable.Range(0, Shot.Width).Any(Function(x) Shot.GetPixel(x, y).GetBrightness() < 0.3)))
+                         F.Close()
+                     Else
+                         F.AcceptButton.PerformClick()
+                     End If
+                 End Sub
+        Dim Count As Func(Of Integer) = Function() If(Directory.Exists(Printed), Directory.GetFiles(Printed).Length, 0)
+        For Each Preview As Boolean In {False, True, False}
+            Dim Before As Integer = Count()
+            Run(Sub() CType(If(Preview, MainForm.PrintPreviewToolStripButton, MainForm.PrintToolStripButton), ToolStripButton).PerformClick())
+            If Preview Then Continue For
+            For Waited As Integer = 1 To 300
+                If Count() > Before Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.True(Count() > Before, "The print did not reach the printer.")
+        Next
+        Assert.Single(Inked)
+        Assert.InRange(Inked(0), 2, 200)
     End Sub
 
     <Fact>
