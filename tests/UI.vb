@@ -72,6 +72,11 @@ Module UI
         UIThread.SetApartmentState(ApartmentState.STA)
         UIThread.Start()
         Ready.WaitOne()
+        ' Ends the UI thread at exit: Mono would abort it, maybe in a paint, whose leftovers then throw.
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                            Host.BeginInvoke(New MethodInvoker(AddressOf Application.ExitThread))
+                                                            UIThread.Join(5000)
+                                                        End Sub
     End Sub
 
     Private Sub Look(ByVal sender As Object, ByVal e As EventArgs)
