@@ -30,12 +30,15 @@ Public Class AFcom
         If SelectIndex = -1 Then Exit Sub
         Try
             Str = Me.ListBox1.Text
+            ' PortName cannot be changed while the port is open, so it is closed first.
+            If A.SerialPort1.IsOpen Then A.SerialPort1.Close()
             A.SerialPort1.PortName = Str
             A.COMStatus.Text = Str
             ' Only the number is saved; for example "COM3" becomes "3".
             SaveCompotr = Str.Replace("COM", "")
             Setting_Resave()
         Catch ex As Exception
+            FormMsgBox(ProgName, 2, LangStr(1220), 300, 160)
         End Try
 
     End Sub

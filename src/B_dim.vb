@@ -30,9 +30,8 @@ Module B_dim
     Public RWCycles As Integer = 50
     Public RWSave As Integer = 0
     ''' <summary>
-    ''' Starts True, and Debug_init only ever sets it True. The debug file check therefore only adds
-    ''' the Dopen control.
+    ''' Starts False; Debug_init sets it True when the debug file is there.
     ''' </summary>
-    Public Debug As Boolean = True
+    Public Debug As Boolean = False
 
 End Module

@@ -79,11 +79,10 @@ Module C_Setting
                             End Try
                         Case "saveencrypt"
                         Case "readwritelatency" ' 写ms数
-                            ' Must be numeric: CInt throws here and the remaining lines are not
-                            ' read.
-                            RWLatency = CInt(s(1))
+                            ' Text that is not a number reads as 0.
+                            RWLatency = CInt(Val(s(1)))
                         Case "readwritesave"
-                            RWSave = CInt(s(1)) ' 读写读是否存盘 默认保存
+                            RWSave = CInt(Val(s(1))) ' 读写读是否存盘 默认保存
                     End Select
                     ' Indexed keys are a 7-letter prefix plus an index, e.g. "DataMax2 = 520" sets
                     ' SetRXFQMax(2) = 520. Longer plain keys fall through harmlessly.
@@ -161,9 +160,8 @@ Module C_Setting
         DAT_Load(st, Loadpath, PathLong, False, False)
 
         For Each s As String In Loadpath
-            ' Every line must have at least 4 non-space characters, or Substring throws. The first
-            ' "path" line wins.
-            If s.Replace(" ", "").Substring(0, 4).ToLower = "path" Then
+            ' The first "path" line wins.
+            If s.Replace(" ", "").ToLower.StartsWith("path") Then
                 PathLoad = s.Substring(s.IndexOf("=") + 1).Trim
                 Exit Sub
             End If

@@ -27,7 +27,11 @@ Module H_读写频
                 A.SerialPort1.PortName = ComName
                 SaveCompotr = ComList(PortIndex).Replace("COM", "")
                 UART_Init()
-                A.SerialPort1.Open()
+                ' A port that cannot be opened is left to COMopen, which reports it.
+                Try
+                    A.SerialPort1.Open()
+                Catch ex As Exception
+                End Try
                 If Not Uart.COMopen(True) Then
                     AFcom.ShowDialog()
                     Exit Sub

@@ -152,7 +152,7 @@ Module G_LangChanged
             .Label11.Text = LangStr(1318) & " 1" & LangStr(1320)
             .Label12.Text = LangStr(1318) & " 2" & LangStr(1320)
             .Label13.Text = LangStr(1318) & " 3" & LangStr(1320)
-            .Label14.Text = LangStr(1318) & " 2" & LangStr(1320)
+            .Label14.Text = LangStr(1318) & " 4" & LangStr(1320)
             ' Position must match ControlToData, which stores index 0, 1, 2, 3 as 0, 2, 3, 5;
             ' ReadToLoad maps those codes back.
             .ComboBox9.Items.Clear()

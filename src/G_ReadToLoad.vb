@@ -43,6 +43,8 @@ Module G_ReadToLoad
                 Case 3
                     PublicParam(13) = 5 '100
             End Select
+            PublicParam(14) = .ComboBox11.SelectedIndex
+            PublicParam(19) = .ComboBox14.SelectedIndex
             Dim Freq As Double
             Dim FreqStr1 As String
             Dim CTC As String
@@ -246,7 +248,8 @@ Module G_ReadToLoad
     ''' <summary>
     ''' Joins the bytes at 4+P to 7+P, most significant first, and returns the value as decimal
     ''' digits padded to 8. This reverses ControlToData: 02, 9D, 19, 10 gives "43850000", shown as
-    ''' 438.5. On any exception the partly built string is returned.
+    ''' 438.5. Four FF bytes, erased memory, give the marker "FFFFFFFF". On any exception the partly
+    ''' built string is returned.
     ''' </summary>
     Public Function FreqToString(ByVal L As Integer, ByVal P As Integer) As String
         Dim A As String = ""
@@ -254,7 +257,7 @@ Module G_ReadToLoad
             For i As Integer = 0 To 3
                 A &= Z_SUB.NUMtoHEX(ChannelParam(L, 4 + P + i))
             Next
-            A = Val("&H" & A).ToString.PadLeft(8, "0")
+            If A <> "FFFFFFFF" Then A = Val("&H" & A).ToString.PadLeft(8, "0")
         Catch ex As Exception
         End Try
         Return A

@@ -36,6 +36,10 @@ Public Class JobTests
         Run(Sub() MainForm.ComportMenu.PerformClick())
         Assert.Equal("COM7", Run(Function() MainForm.COMStatus.Text))
         Assert.Equal("Comport = 7", File.ReadAllLines("Setting.ini")(2))
+        Using Editor As New FileStream("Setting.ini", FileMode.Open, FileAccess.Read, FileShare.None)
+            Run(Sub() MainForm.ComportMenu.PerformClick())
+        End Using
+        Assert.Equal({"AFcom", "The operation failed."}, Said)
     End Sub
 
     <Fact>
@@ -104,13 +108,15 @@ Public Class JobTests
                     .DGV.Item(4, 6).Value = "D754I"
                     .DGV.Item(10, 6).Value = "End"
                     .ComboBox9.SelectedIndex = 3
+                    .ComboBox11.SelectedIndex = 2
+                    .ComboBox14.SelectedIndex = 7
                     ControlToData()
                     File_Save("Saved.dat")
                     NewLoad()
                     Assert.True(File_Open("Saved.dat"))
                     ReadToLoad()
                     Assert.Equal({"455.25", "OFF", "455.25", "D754I", "End"}, { .DGV.Item(1, 6).Value, .DGV.Item(2, 6).Value, .DGV.Item(3, 6).Value, .DGV.Item(4, 6).Value, .DGV.Item(10, 6).Value}.Select(Function(v) CStr(v)))
-                    Assert.Equal("100KHz", .ComboBox9.Text)
+                    Assert.Equal({"100KHz", "50KHz", "7"}, { .ComboBox9.Text, .ComboBox11.Text, .ComboBox14.Text})
                 End With
             End Sub)
     End Sub
