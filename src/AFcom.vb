@@ -31,7 +31,7 @@ Public Class AFcom
         Try
             Str = Me.ListBox1.Text
             ' PortName cannot be changed while the port is open, so it is closed first.
-            If A.SerialPort1.IsOpen Then A.SerialPort1.Close()
+            Uart.COMclose()
             A.SerialPort1.PortName = Str
             A.COMStatus.Text = Str
             ' Only the number is saved; for example "COM3" becomes "3".
