@@ -1,6 +1,6 @@
 Imports System.IO.Ports
 
-Module Module1_UartAgreememt
+Module Module1_UartAgreement
 #Region "  UART   "
     Public passwork As String
     Public TIMEREAD As Long

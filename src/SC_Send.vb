@@ -1,6 +1,6 @@
 Imports System.IO.Ports
 Imports Analog1.SC
-Module SC__Send
+Module SC_Send
     'SC 通信发送
     Function SCsend1(b() As Byte, N As Integer, DT As Long, TTN As Integer, RN As Integer, Checkss As String) As Boolean
         Dim Readss As Boolean = False
