@@ -35,7 +35,7 @@ Public Class AFcom
             A.SerialPort1.PortName = Str
             A.COMStatus.Text = Str
             ' Only the number is saved; for example "COM3" becomes "3".
-            SaveCompotr = Str.Replace("COM", "")
+            SaveComport = Str.Replace("COM", "")
             Setting_Resave()
         Catch ex As Exception
             FormMsgBox(ProgName, 2, LangStr(1220), 300, 160)

@@ -74,10 +74,7 @@ Public Class AFmsg
 
     End Sub
 
-    ''' <summary>
-    ''' Despite its name, this handler is wired to the Retry button.
-    ''' </summary>
-    Private Sub BNyes4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNReTry.Click
+    Private Sub BNReTry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNReTry.Click
         FormMsgBoxbuttoncode = MFormMsgBoxbuttoncodeNames.ReTryKey
         MsgKey = MFormMsgBoxbuttoncodeNames.ReTryKey
         Me.Close()

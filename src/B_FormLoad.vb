@@ -35,8 +35,8 @@ Module B_FormLoad
     End Sub
     Public Sub FormLoad_ComStatus()
         With A
-            If SaveCompotr <> "" Then
-                .COMStatus.Text = "COM" & SaveCompotr '状态栏
+            If SaveComport <> "" Then
+                .COMStatus.Text = "COM" & SaveComport '状态栏
                 Get_PortName()
                 ' A port reading COM1 or blank after Get_PortName counts as unset. The selection
                 ' is cleared and the user must pick a port.

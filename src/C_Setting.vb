@@ -3,7 +3,7 @@ Imports System.IO
 Module C_Setting
     Public DatFirstName As String = "[U186_Analog_Redio]"
 
-    Private SetLang() As String, Loadpath() As String
+    Private SettingLines() As String, Loadpath() As String
     Public FileLong As Integer
     Public PathLong As Integer
     Public FREQSELECT() As String
@@ -11,9 +11,9 @@ Module C_Setting
     Public SetRXFQMin() As Double ' 频率范围
     Public AllKey As String 'MASTER_KEY
     Public HANDSRT As String  '1=>握手，0=>没握手
-    Public SaveCompotr As String '保存的COM号
+    Public SaveComport As String '保存的COM号
     Public PathLoad As String '装载路径
-    Public DAT1() As String
+    Public RWLog() As String
     ''' <summary>
     ''' Reads the settings file as "key = value" lines. Keys are matched case-insensitively and
     ''' unknown keys are ignored.
@@ -21,16 +21,16 @@ Module C_Setting
     Public Sub SettingINI_set()
         Dim ck As Boolean
         Try
-            ck = DAT_Load(SettingPath, SetLang, C_Setting.FileLong, True, False)
+            ck = DAT_Load(SettingPath, SettingLines, C_Setting.FileLong, True, False)
         Catch ex As Exception
             ck = False
         End Try
         Dim indexId As Integer
         For i As Integer = 0 To C_Setting.FileLong
-            indexId = SetLang(i).IndexOf("=")
+            indexId = SettingLines(i).IndexOf("=")
             If indexId > -1 Then
                 ' Only the text between the first and second "=" is kept as the value.
-                Dim s() As String = SetLang(i).Trim.Split("="c)
+                Dim s() As String = SettingLines(i).Trim.Split("="c)
                 If UBound(s) >= 1 Then
                     Dim a1 As Integer
                     s(0) = s(0).Trim
@@ -48,17 +48,17 @@ Module C_Setting
                         Case "comport"
                             Try
                                 If s(1) <> "" Then
-                                    SaveCompotr = s(1)
+                                    SaveComport = s(1)
                                     ' A value such as "3" selects COM3. A non-numeric value or 0
                                     ' stores "0" and blanks the status text.
-                                    If Val(C_Setting.SaveCompotr) > 0 Then
-                                        A.COMStatus.Text = "COM" + SaveCompotr
-                                        A.SerialPort1.PortName = "COM" + SaveCompotr
+                                    If Val(C_Setting.SaveComport) > 0 Then
+                                        A.COMStatus.Text = "COM" + SaveComport
+                                        A.SerialPort1.PortName = "COM" + SaveComport
                                     Else
-                                        SaveCompotr = CStr(0) : A.COMStatus.Text = "   "
+                                        SaveComport = CStr(0) : A.COMStatus.Text = "   "
                                     End If
                                 Else
-                                    SaveCompotr = CStr(0)
+                                    SaveComport = CStr(0)
                                 End If
                             Catch ex As Exception
                             End Try
@@ -127,32 +127,32 @@ Module C_Setting
     '用户关闭时,重新保存所有设计
     Public Sub Setting_Resave()
         '将全球项目存盘:
-        If UBound(SetLang) < 16 Then ReDim Preserve SetLang(16)
+        If UBound(SettingLines) < 16 Then ReDim Preserve SettingLines(16)
         ' Only slots 0, 1, 2, 5, 6 and 11 are rewritten. Other loaded lines are written back
         ' unchanged.
-        SetLang(0) = "[Run]"
+        SettingLines(0) = "[Run]"
 
         If LangFlag = True Then
-            SetLang(1) = "Language = Chinese"
+            SettingLines(1) = "Language = Chinese"
         Else
-            SetLang(1) = "Language = English"
+            SettingLines(1) = "Language = English"
         End If
 
-        SetLang(2) = "Comport = " & C_Setting.SaveCompotr '串口
+        SettingLines(2) = "Comport = " & C_Setting.SaveComport '串口
 
-        SetLang(5) = "ReadWriteLatency = " & CStr(RWLatency) '写ms
-        SetLang(6) = "ReadWriteSave = " & CStr(RWSave) '读写时，是否存盘
+        SettingLines(5) = "ReadWriteLatency = " & CStr(RWLatency) '写ms
+        SettingLines(6) = "ReadWriteSave = " & CStr(RWSave) '读写时，是否存盘
 
-        SetLang(11) = "Path = " & C_Setting.PathLoad '装载路径
+        SettingLines(11) = "Path = " & C_Setting.PathLoad '装载路径
 
-        File.WriteAllLines(SettingPath, SetLang)
+        File.WriteAllLines(SettingPath, SettingLines)
     End Sub
     Public Sub RWTime_Resave()
         Dim st As String = Application.StartupPath & "\RWTime.txt"
         ' The log is always cleared, whether or not it was saved.
-        If RWSave <> 0 Then File.WriteAllLines(st, DAT1) '读写时，是否存盘
+        If RWSave <> 0 Then File.WriteAllLines(st, RWLog) '读写时，是否存盘
 
-        RWCount = -1 : DAT1 = Nothing
+        RWCount = -1 : RWLog = Nothing
     End Sub
 
     Public Sub GetLoadPath()

@@ -25,7 +25,7 @@ Module H_读写频
                 AFcom.ListBox1.SelectedIndex = PortIndex
                 A.COMStatus.Text = ComName
                 A.SerialPort1.PortName = ComName
-                SaveCompotr = ComList(PortIndex).Replace("COM", "")
+                SaveComport = ComList(PortIndex).Replace("COM", "")
                 UART_Init()
                 ' A port that cannot be opened is left to COMopen, which reports it.
                 Try

@@ -49,7 +49,7 @@ Module G_ReadToLoad
             Dim FreqStr1 As String
             Dim CTC As String
             Dim CTCdata As String
-            Dim CTCIndex As Integer
+            Dim Slot As Integer
             For i As Integer = 0 To .DGV.Rows.Count - 1
                 ChannelParam(i, 4) = Val(.DGV.Item(0, i).Value) '信道号
                 '接收频率
@@ -71,11 +71,11 @@ Module G_ReadToLoad
                     CTC = .DGV.Item(j * 2, i).Value
                     ' The slot base is 13 for j = 1 (column 2) and 16 for j = 2 (column 4). The
                     ' type byte is 0 off, 1 CTCSS, 2 DCS ending N, 3 DCS ending I.
-                    CTCIndex = 4 + (j - 1) * 3 + 9
+                    Slot = 4 + (j - 1) * 3 + 9
                     Select Case CTC
                         Case "", "OFF", "关闭" '关闭
                             For k As Integer = 0 To 2
-                                ChannelParam(i, CTCIndex + k) = 0
+                                ChannelParam(i, Slot + k) = 0
                             Next
                         ' The stored bytes are left untouched, so a channel shown this way keeps
                         ' its existing tone data.
@@ -83,12 +83,12 @@ Module G_ReadToLoad
                         Case Else
                             Select Case Right(CTC, 1)
                                 Case "N", "I"
-                                    ChannelParam(i, CTCIndex) = If(Right(CTC, 1) = "N", 2, 3)
+                                    ChannelParam(i, Slot) = If(Right(CTC, 1) = "N", 2, 3)
                                     ' DCS digits are octal: "D023N" gives octal 023 = 19, stored
                                     ' as 00, 13.
                                     CTCdata = Val("&O" & CTC.Substring(1, 3)).ToString
                                 Case Else
-                                    ChannelParam(i, CTCIndex) = 1
+                                    ChannelParam(i, Slot) = 1
                                     ' CTCSS is stored in tenths: "88.5" or "88,5" becomes 885 =
                                     ' 0375, stored as 03, 75. Both separators are dropped because
                                     ' CTCDCSToString formats with the current culture.
@@ -97,7 +97,7 @@ Module G_ReadToLoad
                             End Select
                             CTCdata = Hex(CTCdata).PadLeft(4, "0")
                             For k As Integer = 0 To 1
-                                ChannelParam(i, CTCIndex + k + 1) = Val("&H" & CTCdata.Substring(k * 2, 2))
+                                ChannelParam(i, Slot + k + 1) = Val("&H" & CTCdata.Substring(k * 2, 2))
                             Next
                     End Select
                 Next
@@ -252,35 +252,35 @@ Module G_ReadToLoad
     ''' built string is returned.
     ''' </summary>
     Public Function FreqToString(ByVal L As Integer, ByVal P As Integer) As String
-        Dim A As String = ""
+        Dim HexStr As String = ""
         Try
             For i As Integer = 0 To 3
-                A &= Z_SUB.NUMtoHEX(ChannelParam(L, 4 + P + i))
+                HexStr &= Z_SUB.NUMtoHEX(ChannelParam(L, 4 + P + i))
             Next
-            If A <> "FFFFFFFF" Then A = Val("&H" & A).ToString.PadLeft(8, "0")
+            If HexStr <> "FFFFFFFF" Then HexStr = Val("&H" & HexStr).ToString.PadLeft(8, "0")
         Catch ex As Exception
         End Try
-        Return A
+        Return HexStr
     End Function
     ''' <summary>
     ''' P 0 reads the slot at 13, P 1 the slot at 16. Type 1 with 03, 75 gives "88.5"; type 2 with
     ''' 00, 13 gives "D023N". Unknown types show text 1322, as type 0 does.
     ''' </summary>
     Public Function CTCDCSToString(ByVal L As Integer, ByVal P As Integer) As String
-        Dim A As String
-        Dim B As Integer = 4 + P * 3 + 9
-        A = Z_SUB.NUMtoHEX(ChannelParam(L, B + 1)) & Z_SUB.NUMtoHEX(ChannelParam(L, B + 2)) '记录CTCDCS值,统一放到“A”中
-        Select Case ChannelParam(L, B)
+        Dim Tone As String
+        Dim Slot As Integer = 4 + P * 3 + 9
+        Tone = Z_SUB.NUMtoHEX(ChannelParam(L, Slot + 1)) & Z_SUB.NUMtoHEX(ChannelParam(L, Slot + 2)) '记录CTCDCS值,统一放到“Tone”中
+        Select Case ChannelParam(L, Slot)
             Case 0
-                A = LangStr(1322) '关闭
+                Tone = LangStr(1322) '关闭
             Case 1
-                A = Format(Val("&H" & A) / 10, "0.0")
+                Tone = Format(Val("&H" & Tone) / 10, "0.0")
             Case 2, 3
-                A = "D" & Oct("&H" & A).PadLeft(3, "0") & If(ChannelParam(L, B) = 2, "N", "I")
+                Tone = "D" & Oct("&H" & Tone).PadLeft(3, "0") & If(ChannelParam(L, Slot) = 2, "N", "I")
             Case Else
-                A = LangStr(1322) '关闭
+                Tone = LangStr(1322) '关闭
         End Select
-        CTCDCSToString = A
+        CTCDCSToString = Tone
     End Function
 
     ''' <summary>

@@ -18,7 +18,7 @@ Module H_SendStart
                     ' nothing. A byte of 0 decodes to "7".
                     bbm = Replace(bbm + MCodeREAD(ReadOD(i) And &H77), " ", "")
                 Next
-                passwork = bbm
+                Password = bbm
                 Select Case A.TextBox1.Text
                     Case SuperKey
                         PassWordFlag = True

@@ -8,7 +8,7 @@ Module MMsgBox
         Dim MNY As String
         FormMsgBoxbutton1 = 0
         Application.DoEvents() : Sleep(10)
-        Dim TimeStar As Double
+        Dim Elapsed As Double
         With AFmsg
             AFmsg.Text = Title
             FormMsgBoxStyle = Style
@@ -65,12 +65,12 @@ Module MMsgBox
                     .Location = New Point(AFRW.Location.X + 70, AFRW.Location.Y + 70)
                     .Button1.Left = 160 : .Button1.Top = 84
                     .Label1.Text = "         " & str
-                    TimeStar = (My.Computer.Clock.TickCount - TnowRW) / 1000
+                    Elapsed = (My.Computer.Clock.TickCount - TnowRW) / 1000
                     If Debug = True Then
                         Dim TZ1, TZ2 As String
                         If LangFlag Then TZ1 = ", 使用" : TZ2 = "秒"
                         If Not LangFlag Then TZ1 = ", in " : TZ2 = " seconds"
-                        AFmsg.Text = Title + TZ1 + CStr(Math.Round(TimeStar, 2)) + TZ2
+                        AFmsg.Text = Title + TZ1 + CStr(Math.Round(Elapsed, 2)) + TZ2
                     End If
                     .Button1.Enabled = True
                 Case 21
@@ -197,19 +197,19 @@ Module Module1_ZFile
     End Sub
     Public Sub SaveDatachang(ByVal L1 As Integer, ByVal L2 As Integer)
         ReDim StrWrite(L2 - L1 + 1)
-        Dim LS As String
+        Dim Line As String
         For J As Integer = L1 To L2
-            LS = ""
+            Line = ""
             If J = 0 Then
                 For N As Integer = 0 To 19
-                    LS += HEXss(PublicParam(N)) + Space(1)
+                    Line += HEXss(PublicParam(N)) + Space(1)
                 Next
             Else
                 For N As Integer = 0 To 44
-                    LS += HEXss(ChannelParam(J - 1, N)) + Space(1)
+                    Line += HEXss(ChannelParam(J - 1, N)) + Space(1)
                 Next
             End If
-            StrWrite(J - L1 + 1) = LS
+            StrWrite(J - L1 + 1) = Line
         Next
     End Sub
 End Module

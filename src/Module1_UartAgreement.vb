@@ -2,7 +2,7 @@ Imports System.IO.Ports
 
 Module Module1_UartAgreement
 #Region "  UART   "
-    Public passwork As String
+    Public Password As String
     Public TIMEREAD As Long
     Public MSCOMMFlag As Boolean
     Public APt As RadioButton
@@ -65,11 +65,11 @@ Module Module1_UartAgreement
     End Sub
 
     ''' <summary>
-    ''' Slot 1 holds "02" followed by the hex ASCII code of each character of Rooo. Slots 2–4 hold
-    ''' single bytes, and slots 5–130 hold 126 read frames.
+    ''' Slot 1 holds "02" followed by the hex ASCII code of each character of Greeting. Slots 2–4
+    ''' hold single bytes, and slots 5–130 hold 126 read frames.
     ''' </summary>
     Public Sub CommandLoad()
-        Dim Rooo As String
+        Dim Greeting As String
         Dim Add As Integer
         TIMEREAD = 50
         Dim TXss(7) As String
@@ -77,9 +77,9 @@ Module Module1_UartAgreement
         Dim dd As String
         Dim AddStr As String
         Dim FLASHADD As Integer
-        Rooo = "F1OGRAM"
+        Greeting = "F1OGRAM"
         For Add = 0 To 6
-            TT(Add) = Rooo.Substring(Add, 1)
+            TT(Add) = Greeting.Substring(Add, 1)
             TXss(Add + 1) = Hex(Asc(TT(Add)))
         Next
         TXss(0) = "02"

@@ -32,8 +32,8 @@ Module SC_Send
 
         Try
             RWCount = RWCount + 1
-            ReDim Preserve C_Setting.DAT1(RWCount)
-            C_Setting.DAT1(RWCount) = WWss & " ----》》  Time = " & DT & " Cycles = " & TT1
+            ReDim Preserve C_Setting.RWLog(RWCount)
+            C_Setting.RWLog(RWCount) = WWss & " ----》》  Time = " & DT & " Cycles = " & TT1
         Catch ex As Exception
             ' If logging fails, RWCount resets to -1, so the next entry starts again at 0.
             RWCount = -1

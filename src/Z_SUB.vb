@@ -35,11 +35,11 @@ Module Z_SUB
         Return ss
     End Function
 
-    Public Function Array_string(A() As Byte, p1 As Integer, p2 As Integer) As String
-        ' 数组 A , 区间 p1 –p2 内的数据 ，转换成 Textbox 显示字符串
+    Public Function Array_string(Bytes() As Byte, p1 As Integer, p2 As Integer) As String
+        ' 数组 Bytes , 区间 p1 –p2 内的数据 ，转换成 Textbox 显示字符串
         Dim ss As String = ""
         For i = p1 To p2
-            ss = ss & " " & HEXss(A(i))
+            ss = ss & " " & HEXss(Bytes(i))
         Next
         Return Trim(ss)
     End Function

@@ -23,7 +23,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub ComportIsAskedForAtStartAndSaved()
-        SaveCompotr = Nothing
+        SaveComport = Nothing
         Load(Function(Ini) Ini.Replace("Comport = 3", ""))
         Assert.Equal({"AFcom"}, Said)
         Answer = Sub(F)
@@ -185,7 +185,7 @@ Public Class JobTests
         Load()
         Run(Sub()
                 Dim Main As A = MainForm
-                SaveCompotr = "5"
+                SaveComport = "5"
                 Main.ExitToolStripMenuItem.PerformClick()
                 Assert.True(Main.IsDisposed)
             End Sub)
