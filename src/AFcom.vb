@@ -24,10 +24,8 @@ Public Class AFcom
 
     Sub COM_change()
         Dim Str As String
-        Dim SelectIndex As Integer
-        SelectIndex = Me.ListBox1.SelectedIndex
         ' With nothing selected no change is made, yet BNok_Click still closes the dialog.
-        If SelectIndex = -1 Then Exit Sub
+        If Me.ListBox1.SelectedIndex = -1 Then Exit Sub
         Try
             Str = Me.ListBox1.Text
             ' PortName cannot be changed while the port is open, so it is closed first.

@@ -19,20 +19,15 @@ Module C_Setting
     ''' unknown keys are ignored.
     ''' </summary>
     Public Sub SettingINI_set()
-        Dim ck As Boolean
         Try
-            ck = DAT_Load(SettingPath, SettingLines, C_Setting.FileLong, True, False)
+            DAT_Load(SettingPath, SettingLines, C_Setting.FileLong, True, False)
         Catch ex As Exception
-            ck = False
         End Try
-        Dim indexId As Integer
         For i As Integer = 0 To C_Setting.FileLong
-            indexId = SettingLines(i).IndexOf("=")
-            If indexId > -1 Then
+            If SettingLines(i).IndexOf("=") > -1 Then
                 ' Only the text between the first and second "=" is kept as the value.
                 Dim s() As String = SettingLines(i).Trim.Split("="c)
                 If UBound(s) >= 1 Then
-                    Dim a1 As Integer
                     s(0) = s(0).Trim
                     s(1) = s(1).Trim
                     Select Case s(0).ToLower
@@ -55,16 +50,15 @@ Module C_Setting
                                         A.COMStatus.Text = "COM" + SaveComport
                                         A.SerialPort1.PortName = "COM" + SaveComport
                                     Else
-                                        SaveComport = CStr(0) : A.COMStatus.Text = "   "
+                                        SaveComport = "0" : A.COMStatus.Text = "   "
                                     End If
                                 Else
-                                    SaveComport = CStr(0)
+                                    SaveComport = "0"
                                 End If
                             Catch ex As Exception
                             End Try
                         Case "radioname"  'DataFirstName[U186_Analog_Redio]
-                            a1 = s(1).IndexOf("[")
-                            If a1 <> -1 Then
+                            If s(1).IndexOf("[") <> -1 Then
                                 DatFirstName = s(1).Trim.ToUpper ' 数据头
                             End If
                         Case "masterkey"
@@ -140,8 +134,8 @@ Module C_Setting
 
         SettingLines(2) = "Comport = " & C_Setting.SaveComport '串口
 
-        SettingLines(5) = "ReadWriteLatency = " & CStr(RWLatency) '写ms
-        SettingLines(6) = "ReadWriteSave = " & CStr(RWSave) '读写时，是否存盘
+        SettingLines(5) = "ReadWriteLatency = " & RWLatency '写ms
+        SettingLines(6) = "ReadWriteSave = " & RWSave '读写时，是否存盘
 
         SettingLines(11) = "Path = " & C_Setting.PathLoad '装载路径
 

@@ -52,25 +52,25 @@ Module H_读写频
             Select Case RorW
                 Case False                  '写
                     ControlToData()
-                    If HandOK AndAlso WriteFQData(0, 16) Then
+                    If HandOK AndAlso WriteFQData(0, CHMax0) Then
                         FormMsgBox(ProgName, 2, LangStr(1420), 300, 160)
                     Else
                         FormMsgBox(ProgName, 2, LangStr(1421), 300, 160)
                     End If
                 Case True                   '读
-                    If HandOK AndAlso ReadFQData(0, 16) Then
+                    If HandOK AndAlso ReadFQData(0, CHMax0) Then
                         FormMsgBox(ProgName, 2, LangStr(1418), 300, 160)
                         ReadToLoad()
                     Else
                         FormMsgBox(ProgName, 2, LangStr(1419), 300, 160)
                     End If
             End Select
-            ' MsgKey holds the button picked in the dialog: 1 or 8 closes the progress form, 2
+            ' MsgKey holds the button picked in the dialog: Yes, or 8, closes the progress form, No
             ' resets its bar.
             Select Case MsgKey
-                Case 1, 8
+                Case MFormMsgBoxbuttoncodeNames.YesKey, 8
                     AFRW.Close()
-                Case 2
+                Case MFormMsgBoxbuttoncodeNames.NoKey
                     AFRW.PG.Value = 0
             End Select
         Catch ex As Exception

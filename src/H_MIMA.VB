@@ -4,8 +4,8 @@ Module H_MIMA
     Public Sub WRITEMIMA() '写入密码
         Dim MM As String = A.TextBox1.Text
         Dim MMOLD As String = A.TextBox2.Text
-        For i As Integer = 1 To 6
-            ReadData(123, 3 + i) = &HFF
+        For i As Integer = 1 To PwdLen
+            ReadData(PwdAddr, 3 + i) = &HFF
         Next
         MIMACLEAR = False : Select Case MMOLD
             Case ""                  '不需要密码
@@ -19,7 +19,7 @@ Module H_MIMA
 
     Public Sub MimaToRD(ByVal MM As String)
         For i As Integer = 1 To Len(MM)
-            ReadData(123, 3 + i) = MCodeWRITE(Mid(MM, i, 1))
+            ReadData(PwdAddr, 3 + i) = MCodeWRITE(Mid(MM, i, 1))
         Next
     End Sub
     Public Function MCodeWRITE(ByVal SS As String) As Integer

@@ -5,7 +5,6 @@ Module MMsgBox
     ' 入口：标题字符串，样式，提示内容，宽度，高度。
     ' 出口：0,1,2,...按钮号。
     Public Function FormMsgBox(ByVal Title As String, ByVal Style As Integer, ByVal str As String, ByVal Mwidth As Integer, ByVal Mheight As Integer) As Integer
-        Dim MNY As String
         FormMsgBoxbutton1 = 0
         Application.DoEvents() : Sleep(10)
         Dim Elapsed As Double
@@ -35,11 +34,10 @@ Module MMsgBox
                     .BNno.Top = 88
                     .BNno.Left = 180
                     .BNyes.Top = 88 : .BNyes.Left = 85
-                    MNY = LangStr(1001)
                     .BNyes.Text = LangStr(1001)
                     .BNno.Text = LangStr(1002)
                     .Label1.Text = "         " & str
-                    .BNyes.Enabled = True : MsgKey = 1
+                    .BNyes.Enabled = True : MsgKey = MFormMsgBoxbuttoncodeNames.YesKey
                 Case 11
                     .Width = Mwidth
                     .Height = Mheight
@@ -48,11 +46,10 @@ Module MMsgBox
                     .BNno.Top = 88
                     .BNno.Left = 180
                     .BNyes.Top = 88 : .BNyes.Left = 85
-                    MNY = LangStr(1001)
                     .BNyes.Text = LangStr(1001)
                     .BNno.Text = LangStr(1002)
                     .Label1.Text = "         " & str
-                    .BNyes.Enabled = True : MsgKey = 1
+                    .BNyes.Enabled = True : MsgKey = MFormMsgBoxbuttoncodeNames.YesKey
                 Case 12
                     .Width = Mwidth : .Height = Mheight
                     .Button1.Left = 160
@@ -127,7 +124,7 @@ Module Module1_DataPublic
     Public ChannelParam(15, 44) As Byte
     Public ComD() As Byte, RRW() As Byte  '密码
 
-    Public WriteBuf(130, 11), ReadData(130, 11) As Byte
+    Public WriteBuf(RDstopline, 11), ReadData(RDstopline, 11) As Byte
 
     Public CopyReadData(,) As Byte            '读取所有寄存器拷贝
 
@@ -191,7 +188,7 @@ Module Module1_ZFile
     End Sub
 
     Public Sub File_Save(ByVal FileName As String)
-        SaveDatachang(0, 16)
+        SaveDatachang(0, CHMax0)
         StrWrite(0) = DatFirstName
         System.IO.File.WriteAllLines(FileName, StrWrite)
     End Sub

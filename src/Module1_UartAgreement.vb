@@ -73,14 +73,12 @@ Module Module1_UartAgreement
         Dim Add As Integer
         TIMEREAD = 50
         Dim TXss(7) As String
-        Dim TT(6) As String
         Dim dd As String
         Dim AddStr As String
         Dim FLASHADD As Integer
         Greeting = "F1OGRAM"
         For Add = 0 To 6
-            TT(Add) = Greeting.Substring(Add, 1)
-            TXss(Add + 1) = Hex(Asc(TT(Add)))
+            TXss(Add + 1) = Hex(Asc(Greeting.Substring(Add, 1)))
         Next
         TXss(0) = "02"
         dd = String.Join(Space(1), TXss)
@@ -91,12 +89,12 @@ Module Module1_UartAgreement
         StrData(4, "05")
 
         AddStr = NUMtoHEX(8)
-        For Add = 0 To 125
+        For Add = 0 To RDstopline - RDstartline
             ' Addresses step by 8 to match the length byte, e.g. Add 33 gives 264, which becomes
             ' "52 01 08 08".
             FLASHADD = Add * &H8
             dd = "52 " & HEXss(CByte(FLASHADD \ 256)) & Space(1) & HEXss(CByte(FLASHADD Mod 256)) & Space(1) & AddStr
-            StrData(Add + 5, dd)
+            StrData(Add + RDstartline, dd)
         Next
     End Sub
 

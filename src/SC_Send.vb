@@ -3,7 +3,6 @@ Imports Analog1.SC
 Module SC_Send
     'SC 通信发送
     Function SCsend1(b() As Byte, N As Integer, DT As Long, TTN As Integer, RN As Integer, Checkss As String) As Boolean
-        Dim Readss As Boolean = False
         Dim myp As SerialPort = A.SerialPort1
         ReadOD = Nothing
         Runss = ""
