@@ -3,7 +3,7 @@ Imports System.IO
 Module C_Setting
     Public DatFirstName As String = "[U186_Analog_Redio]"
 
-    Private SettingLines() As String, Loadpath() As String
+    Private SettingLines() As String, LRTLines() As String
     Public FileLong As Integer
     Public PathLong As Integer
     Public FREQSELECT() As String
@@ -111,7 +111,7 @@ Module C_Setting
                 ' Adds only one placeholder item, so FQValue indices must run consecutively from
                 ' 0. After a gap, Items(Z) throws and the entry stays only in FREQSELECT.
                 If mc < (Z + 1) Then .Items.Add(Z + 1 - mc)
-                Com1Max = .Items.Count
+                CB1Max = .Items.Count
                 .Items(Z) = s
             End With
         Catch ex As Exception
@@ -151,9 +151,9 @@ Module C_Setting
 
     Public Sub GetLoadPath()
         Dim st As String = Application.StartupPath & "\LRT.log"
-        DAT_Load(st, Loadpath, PathLong, False, False)
+        DAT_Load(st, LRTLines, PathLong, False, False)
 
-        For Each s As String In Loadpath
+        For Each s As String In LRTLines
             ' The first "path" line wins.
             If s.Replace(" ", "").ToLower.StartsWith("path") Then
                 PathLoad = s.Substring(s.IndexOf("=") + 1).Trim
@@ -163,10 +163,10 @@ Module C_Setting
     End Sub
     Public Sub SetLoadPath()
         Dim st As String = Application.StartupPath & "\LRT.log"
-        If UBound(Loadpath) < 0 Then ReDim Preserve Loadpath(0)
+        If UBound(LRTLines) < 0 Then ReDim Preserve LRTLines(0)
         ' Replaces only the first line and keeps any others.
-        Loadpath(0) = "Path = " & C_Setting.PathLoad
-        File.WriteAllLines(st, Loadpath)
+        LRTLines(0) = "Path = " & C_Setting.PathLoad
+        File.WriteAllLines(st, LRTLines)
     End Sub
 
 End Module

@@ -215,7 +215,7 @@ Module G_ReadToLoad
                     ' entry stays selected and the value is still shown.
                     If (RXFQMin <= FreqNum And FreqNum <= RXFQMax) = False Then
                         '不在范围内，则进行调整。
-                        For j As Integer = 0 To Com1Max - 1
+                        For j As Integer = 0 To CB1Max - 1
                             .CB1index = j
                             .ComboBox1.SelectedIndex = j
                             If (RXFQMin <= FreqNum And FreqNum <= RXFQMax) Then

@@ -214,7 +214,7 @@ Module Module1_Setting
 
     Public CB1Flag As Boolean = False
 
-    Public CHnum As Integer, RXFQMax, RXFQMin As Double, Com1Max As Integer
+    Public CHnum As Integer, RXFQMax, RXFQMin As Double, CB1Max As Integer
     Public ReadOrWrite As String
 
     Public Sub A_Asetup()
