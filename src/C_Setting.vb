@@ -19,10 +19,7 @@ Module C_Setting
     ''' unknown keys are ignored.
     ''' </summary>
     Public Sub SettingINI_set()
-        Try
-            DAT_Load(SettingPath, SettingLines, C_Setting.FileLong, True, False)
-        Catch ex As Exception
-        End Try
+        DAT_Load(SettingPath, SettingLines, C_Setting.FileLong, True, False)
         For i As Integer = 0 To C_Setting.FileLong
             If SettingLines(i).IndexOf("=") > -1 Then
                 ' Only the text between the first and second "=" is kept as the value.
