@@ -223,13 +223,13 @@ Module G_ReadToLoad
                             End If
                         Next
                     End If
-                    .DGV.Item(1, i).Value = Val(FreqStr1) / 100000
+                    .DGV.Item(1, i).Value = CStr(Val(FreqStr1) / 100000)
                 End If
                 '发射频率
                 If FreqStr2 = "FFFFFFFF" Or FreqStr2 = "00000000" Then
                     .DGV.Item(3, i).Value = Nothing
                 Else
-                    .DGV.Item(3, i).Value = Val(FreqStr2) / 100000
+                    .DGV.Item(3, i).Value = CStr(Val(FreqStr2) / 100000)
                 End If
                 ' Rows without a receive frequency skip the tone and option columns, which keep
                 ' their previous contents.

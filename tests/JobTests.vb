@@ -84,6 +84,12 @@ Public Class JobTests
                     .DGV.Item(1, 2).Value = ""
                     Assert.True(.DGV.Item(2, 2).ReadOnly)
                     Assert.Equal("", .DGV.Item(2, 2).Value)
+                    .DGV.CurrentCell = .DGV.Item(1, 0)
+                    .DGV.BeginEdit(False)
+                    .DGV.EditingControl.Text = ""
+                    .DGV.EndEdit()
+                    Assert.True(.DGV.Item(2, 0).ReadOnly)
+                    Assert.Equal("", .DGV.Item(3, 0).Value)
                 End With
             End Sub)
     End Sub
